@@ -196,6 +196,33 @@ Public Class Operations
         Return True
     End Function
 
+    Friend Function ExecuteNonQuery(ByVal strSQL As String, ByVal ParamArray Values() As Object) As Integer
+        Return CreateCommand(strSQL, Values).ExecuteNonQuery()
+    End Function
+
+    Friend Function ExecuteReader(ByVal strSQL As String, ByVal ParamArray Values() As Object) As IDataReader
+        Return CreateCommand(strSQL, Values).ExecuteReader()
+    End Function
+
+    Friend Function ExecuteScalar(ByVal strSQL As String, ByVal ParamArray Values() As Object) As Object
+        Return CreateCommand(strSQL, Values).ExecuteScalar()
+    End Function
+
+    ''' <summary>
+    ''' The values are handed on as the parameters @p0, @p1, ... of the statement.
+    ''' </summary>
+    Private Function CreateCommand(ByVal strSQL As String, ByVal Values() As Object) As IDbCommand
+        Dim cmd As IDbCommand = pConnection.CreateCommand()
+        cmd.CommandText = strSQL
+        For i As Integer = 0 To Values.Length - 1
+            Dim prm As IDbDataParameter = cmd.CreateParameter()
+            prm.ParameterName = "@p" & i
+            prm.Value = Values(i)
+            cmd.Parameters.Add(prm)
+        Next
+        Return cmd
+    End Function
+
     Public Function Load() As Boolean
         Return LoadOperationsObject()
     End Function
@@ -289,7 +316,10 @@ Public Class Operations
                 End If
             End If
             m_Dataset = New DataSet
+            m_Dataset.Tables.Add("Operations").Load(ExecuteReader(strSQL))
             m_Dataview = m_Dataset.Tables("Operations").DefaultView
+            ' The grid is read-only: without a new row, an empty list can get the focus.
+            m_Dataview.AllowNew = False
             If strSortColumn = "" Then
                 strSortColumn = "Name"
                 m_OperationsForm.cbSort.SelectedIndex = 1
@@ -325,7 +355,7 @@ Public Class Operations
     End Function
 
     Public Function ShowPriceForm(ByVal Statusbar As Object) As DialogResult
-        Return DialogResult.None
+        Return m_OperationsPriceForm.ShowDialog()
     End Function
 
     Public Function ShowForm() As DialogResult
@@ -380,7 +410,8 @@ Public Class Operations
                   CInt(Operation.IsVeryUsed).ToString & ", " & _
                   Operation.GroupID & ")"
 
-        Operation.ID = 0
+        ExecuteNonQuery(strSQL)
+        Operation.ID = CInt(ExecuteScalar("SELECT @@IDENTITY"))
         Load()
         Return True
     End Function
@@ -409,6 +440,7 @@ Public Class Operations
                  " IsVeryUsed = " & CInt(Operation.IsVeryUsed).ToString & ", " + _
                  " GroupID = " & Operation.GroupID & _
                  " WHERE ID = " & Operation.ID
+        ExecuteNonQuery(strSQL)
 
         Load()
 
@@ -419,6 +451,7 @@ Public Class Operations
         Dim strSQL As String = "UPDATE Operations SET " + _
                  " GroupID = " & groupID & _
                  " WHERE ID = " & OperationID
+        ExecuteNonQuery(strSQL)
         Load()
     End Sub
 
@@ -426,7 +459,9 @@ Public Class Operations
         Dim strSQL As String
 
         strSQL = "DELETE FROM Operations WHERE ID = " & Operation.ID
+        ExecuteNonQuery(strSQL)
         strSQL = "DELETE FROM store WHERE OperationID = " & Operation.ID
+        ExecuteNonQuery(strSQL)
         Load()
         Return True
     End Function
@@ -437,7 +472,9 @@ Public Class Operations
         Try
             strSQL = " SELECT TOP 1 ID FROM operations " + _
                     " WHERE OperationID = " & Operation.ID
-            If 0 > 0 Then Return True
+            Using drUsed As IDataReader = ExecuteReader(strSQL)
+                If drUsed.Read() Then Return True
+            End Using
         Catch
             Return False
         End Try
@@ -789,7 +826,7 @@ Public Class Operations
                      " OR Catalog3 = '" & Search & "')"
         End If
 
-        Dim drOperations As IDataReader = Nothing
+        Dim drOperations As IDataReader = ExecuteReader(strSQL)
 
         If drOperations.Read() Then
             Try

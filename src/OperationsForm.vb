@@ -328,7 +328,7 @@ Public Class OperationsForm
             ' Defaults to Cancel, so any way of closing except OK reports Cancel to the caller.
             Me.FormResult = DialogResult.Cancel
 
-            If (m_Operation.Operation.Search = "" AndAlso dgView.Tag.ToString = String.Empty) Then dgView.Tag = "0"
+            If (m_Operation.Operation.Search = "" AndAlso CStr(dgView.Tag) = String.Empty) Then dgView.Tag = "0"
 
             ResizeGridColumns()
             ' trvGroups.Tag carries the codes of the nodes expanded during the last opening. The

@@ -1,0 +1,63 @@
+''' <summary>
+''' Helpers of the tests: a new database file through the SQL Server stand-in, items added
+''' through Operations.Add, and answers to the dialogs that a test opens modally.
+''' </summary>
+Friend Module TestDatabase
+
+    Public Function NewOperations() As Operations
+        Dim cnDatabase As New SqlServerConnection(IO.Path.GetTempFileName())
+        cnDatabase.Open()
+        Execute(cnDatabase, IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Telbebex.sql")))
+        Dim Items As New Operations
+        Items.Init(cnDatabase)
+        Items.Load()
+        Return Items
+    End Function
+
+    Public Sub Execute(ByVal cnDatabase As IDbConnection, ByVal strSQL As String)
+        Dim cmd As IDbCommand = cnDatabase.CreateCommand()
+        cmd.CommandText = strSQL
+        cmd.ExecuteNonQuery()
+    End Sub
+
+    Public Function AddItem(ByVal Items As Operations, ByVal strCode As String, ByVal strName As String, _
+    Optional ByVal strBarcode As String = "", Optional ByVal strCatalog As String = "", Optional ByVal GroupID As Integer = -1) As Integer
+        Items.Operation = New Operations.TOperation
+        Items.Operation.Code = strCode
+        Items.Operation.Name = strName
+        Items.Operation.BarCode1 = strBarcode
+        Items.Operation.Catalog1 = strCatalog
+        Items.Operation.GroupID = GroupID
+        Items.Validate()
+        Items.Add()
+        Return Items.Operation.ID
+    End Function
+
+    ''' <summary>Loads the listed item with this ID into Operation; False when it is not listed.</summary>
+    Public Function LoadItem(ByVal Items As Operations, ByVal ID As Integer) As Boolean
+        Dim dvItems As DataView = CType(Items.Cm.List, DataView)
+        For i As Integer = 0 To dvItems.Count - 1
+            If CInt(dvItems(i)("ID")) = ID Then
+                Items.LoadOperation(i)
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ''' <summary>Runs Action on the next form of type T that shows, from its message loop.</summary>
+    Public Sub Answer(Of T As Form)(ByVal Action As Action(Of T))
+        Dim Handler As EventHandler = Nothing
+        Handler = Sub(sender As Object, e As EventArgs)
+                      For Each frm As Form In Application.OpenForms
+                          If TypeOf frm Is T AndAlso frm.Visible Then
+                              RemoveHandler Application.Idle, Handler
+                              Action(CType(frm, T))
+                              Return
+                          End If
+                      Next
+                  End Sub
+        AddHandler Application.Idle, Handler
+    End Sub
+
+End Module
