@@ -101,6 +101,12 @@ Public Class Operations
         End Set
     End Property
 
+    Public ReadOnly Property MultipleRowSelection() As Boolean
+        Get
+            Return m_MultipleRowSelection
+        End Get
+    End Property
+
     Public Property OperationID() As Integer
         Get
             Return m_OperationID

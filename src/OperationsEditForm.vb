@@ -76,10 +76,9 @@ Public Class OperationsEditForm
 
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
-        ' An empty name keeps the dialog open on the first tab with the name box focused, and
-        ' nothing is written to the item. A name of only spaces passes here and is stored empty
-        ' after RTrim.
-        If tbName.Text = "" Then
+        ' An empty name, or one of only spaces, keeps the dialog open on the first tab with the
+        ' name box focused, and nothing is written to the item.
+        If tbName.Text.Trim = "" Then
             tabOperations.SelectedIndex = 0
             tbName.Focus()
             Exit Sub
@@ -169,18 +168,53 @@ Public Class OperationsEditForm
             Case ActionType.Add
                 Try
                     SqlStmt = "SELECT Code FROM Operations WHERE Code = '" & m_Operation.Operation.Code & "'"
+                    If IsDuplicate(SqlStmt, tbCode) Then Exit Sub
                     SqlStmt = "SELECT Name FROM Operations WHERE Name = '" & m_Operation.Operation.Name & "'"
+                    If IsDuplicate(SqlStmt, tbName) Then Exit Sub
+                    m_Operation.Add()
                 Catch
                 End Try
 
             Case ActionType.Edit
                 Try
                     SqlStmt = "SELECT Code FROM Operations WHERE Code = '" & m_Operation.Operation.Code & "'" & " AND ID <> " & m_Operation.Operation.ID
+                    If IsDuplicate(SqlStmt, tbCode) Then Exit Sub
+                    m_Operation.Edit()
                 Catch
                 End Try
 
         End Select
 
+        Me.FormResult = System.Windows.Forms.DialogResult.OK
+        Me.Close()
+
+    End Sub
+
+    ''' <summary>
+    ''' True when the query finds another item with the box's value; the box is then marked and
+    ''' focused, and the dialog stays open.
+    ''' </summary>
+    Private Function IsDuplicate(ByVal SqlStmt As String, ByVal tbBox As TextBox) As Boolean
+        Dim drFound As IDataReader = m_Operation.ExecuteReader(SqlStmt)
+        Dim bFound As Boolean = drFound.Read()
+        drFound.Close()
+        If bFound Then
+            tabOperations.SelectedIndex = 0
+            OperationErrorProvider.SetError(tbBox, Operations.Rm.GetString("strDuplicate"))
+            tbBox.Focus()
+        End If
+        Return bFound
+    End Function
+
+    ''' <summary>
+    ''' Adds the units that items already use, each once, after the standard ones.
+    ''' </summary>
+    Private Sub AddUsedMeasures(ByVal cbMeasure As System.Windows.Forms.ComboBox, ByVal SqlStmt As String)
+        Dim drMeasures As IDataReader = m_Operation.ExecuteReader(SqlStmt)
+        While drMeasures.Read()
+            If Not cbMeasure.Items.Contains(drMeasures(0).ToString) Then cbMeasure.Items.Add(drMeasures(0).ToString)
+        End While
+        drMeasures.Close()
     End Sub
 
     ''' <summary>
@@ -202,6 +236,7 @@ Public Class OperationsEditForm
         Dim SqlStmt As String
 
         SqlStmt = BaseMeasuresSTD1 & BaseMeasuresSTD2 & BaseMeasuresSTD3
+        AddUsedMeasures(cbMeasure, SqlStmt)
 
     End Sub
 
@@ -222,6 +257,7 @@ Public Class OperationsEditForm
         Dim SqlStmt As String
 
         SqlStmt = ExtraMeasuresSTD1 & ExtraMeasuresSTD2 & ExtraMeasuresSTD3
+        AddUsedMeasures(cbMeasure, SqlStmt)
 
     End Sub
 

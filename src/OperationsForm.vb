@@ -201,14 +201,15 @@ Public Class OperationsForm
             m_Operation.Operation.ID = m_Operation.GetID(dgView.CurrentRowIndex)
             m_Operation.Find(m_Operation.Operation.ID)
             If m_Operation.Operation.ID <> 1 Then
-                ' An item that is still in use is not deleted; only the in-use message text is
-                ' built.
+                ' An item that is still in use is not deleted and gets the in-use message; any
+                ' other item is deleted only after Yes to the prompt.
                 If m_Operation.IsUsed Then
-                    m_Operation.GetResStringWithParams(Operations.Rm.GetString("strOperationIsUsed"), _
-                    New String() {m_Operation.Operation.Name})
+                    MessageBox.Show(m_Operation.GetResStringWithParams(Operations.Rm.GetString("strOperationIsUsed"), _
+                    New String() {m_Operation.Operation.Name}), Me.Text)
                 Else
-                    m_Operation.GetResStringWithParams(Operations.Rm.GetString("strDelPrompt"), _
-                    New String() {dgView.Item(CInt(dgView.CurrentRowIndex), 1).ToString()})
+                    If MessageBox.Show(m_Operation.GetResStringWithParams(Operations.Rm.GetString("strDelPrompt"), _
+                    New String() {dgView.Item(CInt(dgView.CurrentRowIndex), 1).ToString()}), Me.Text, _
+                    MessageBoxButtons.YesNo) <> DialogResult.Yes Then Exit Try
 
                     Dim i As Integer = dgView.VisibleRowCount
                     ' The cursor position is kept before Delete and restored after the group view
@@ -647,9 +648,13 @@ Public Class OperationsForm
 
             For i = 0 To CType(dgView.DataSource, DataView).Count - 1
                 m_Operation.LoadOperation(i)
-                If m_Operation.SelectedOperations.IndexOf(m_Operation.Operation) = -1 Then
+                ' The current row always counts; the other selected rows only with multiple selection.
+                If ((m_Operation.MultipleRowSelection AndAlso dgView.IsSelected(i)) OrElse i = dgView.CurrentRowIndex) _
+                AndAlso m_Operation.SelectedOperations.IndexOf(m_Operation.Operation) = -1 Then
+                    m_Operation.SelectedOperations.Add(m_Operation.Operation)
                 End If
             Next
+            m_Operation.LoadOperation(dgView.CurrentRowIndex)
         End If
     End Sub
 

@@ -46,11 +46,11 @@ Friend Module TestDatabase
     End Function
 
     ''' <summary>Runs Action on the next form of type T that shows, from its message loop.</summary>
-    Public Sub Answer(Of T As Form)(ByVal Action As Action(Of T))
+    Public Sub Answer(Of T As Form)(ByVal Action As Action(Of T), Optional ByVal strTypeName As String = Nothing)
         Dim Handler As EventHandler = Nothing
         Handler = Sub(sender As Object, e As EventArgs)
                       For Each frm As Form In Application.OpenForms
-                          If TypeOf frm Is T AndAlso frm.Visible Then
+                          If TypeOf frm Is T AndAlso frm.Visible AndAlso (strTypeName Is Nothing OrElse frm.GetType().Name = strTypeName) Then
                               RemoveHandler Application.Idle, Handler
                               Action(CType(frm, T))
                               Return
@@ -58,6 +58,24 @@ Friend Module TestDatabase
                       Next
                   End Sub
         AddHandler Application.Idle, Handler
+    End Sub
+
+    ''' <summary>Clicks the button strButton of the next message box that shows.</summary>
+    Public Sub AnswerMessageBox(ByVal strButton As String)
+        Answer(Of Form)(Sub(frm As Form)
+                            For Each ctl As Control In frm.Controls
+                                If TypeOf ctl Is Button AndAlso ctl.Text.Replace("&", "") = strButton Then CType(ctl, Button).PerformClick()
+                            Next
+                        End Sub, "MessageBoxForm")
+    End Sub
+
+    ''' <summary>Types the text into the items dialog as its search as you type sees it.</summary>
+    Public Sub TypeKeys(ByVal frm As OperationsForm, ByVal strKeys As String)
+        Dim KeyPress As Reflection.MethodInfo = GetType(OperationsForm).GetMethod("OperationsForm_KeyPress", _
+            Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each chKey As Char In strKeys
+            KeyPress.Invoke(frm, New Object() {frm, New KeyPressEventArgs(chKey)})
+        Next
     End Sub
 
 End Module
