@@ -149,6 +149,7 @@ Public Class OperationsEditForm
             If m_Action = ActionType.Add Then
                 m_Operation.Operation.GroupID = -1
             End If
+            If Not IsNothing(Me.trvGroups.SelectedNode) Then m_Operation.Operation.GroupID = m_Groups.GetID(Me.trvGroups.SelectedNode.Tag.ToString)
         End If
 
         ' A GroupID of 0 is stored as -1, the same rule Load applies.
@@ -314,6 +315,7 @@ Public Class OperationsEditForm
             If Not IsNothing(ExpNodesCode) Then
                 Me.ExpNodesCode = ExpNodesCode
             End If
+            m_Groups.FillTree(Me.trvGroups, Me.ExpNodesCode, m_Groups.GetCode(m_Operation.Operation.GroupID))
 
             tabOperations.SelectedIndex = 0
 
@@ -376,6 +378,12 @@ Public Class OperationsEditForm
             NewNodeRTF = Me.trvGroups.SelectedNode.Tag.ToString
         End If
 
+        Dim strName As String = InputBox(Me.btnNewGroup.Text)
+        If strName.Trim <> "" Then
+            m_Groups.FillTree(Me.trvGroups, Me.ExpNodesCode, m_Groups.Add(NewNodeRTF, strName))
+            Me.m_RefreshGroups = Me.m_RefreshGroups Or GroupsAction.Reload
+        End If
+
         Me.trvGroups.Focus()
 
     End Sub
@@ -389,6 +397,12 @@ Public Class OperationsEditForm
 
         If Not IsNothing(Me.trvGroups.SelectedNode) Then
             Me.trvGroups.SelectedNode.Tag.ToString()
+            Dim strName As String = InputBox(Me.btnEditGroup.Text, , Me.trvGroups.SelectedNode.Text)
+            If strName.Trim <> "" Then
+                m_Groups.Rename(Me.trvGroups.SelectedNode.Tag.ToString, strName)
+                m_Groups.FillTree(Me.trvGroups, Me.ExpNodesCode, Me.trvGroups.SelectedNode.Tag.ToString)
+                Me.m_RefreshGroups = Me.m_RefreshGroups Or GroupsAction.Reload
+            End If
         End If
 
         Me.trvGroups.Focus()
@@ -405,6 +419,12 @@ Public Class OperationsEditForm
 
         If Not IsNothing(selNode) Then
             Dim nodeCount As Integer = selNode.GetNodeCount(True)
+            ' A group with subgroups is not deleted.
+            If nodeCount = 0 Then
+                m_Groups.Delete(selNode.Tag.ToString)
+                m_Groups.FillTree(Me.trvGroups, Me.ExpNodesCode, "")
+                Me.m_RefreshGroups = Me.m_RefreshGroups Or GroupsAction.Reload
+            End If
         End If
 
         Me.trvGroups.Focus()

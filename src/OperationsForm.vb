@@ -10,6 +10,7 @@ Public Class OperationsForm
     '------------------------------------------------------------------------
     Dim m_Operation As Operations
     Private ExpNodesCode As New ArrayList()
+    Private m_Groups As OperationGroups
 
 #End Region
 
@@ -36,6 +37,7 @@ Public Class OperationsForm
         MyBase.New()
 
         m_Operation = Operation
+        m_Groups = New OperationGroups(Operation)
         'This call is required by the Windows Form Designer.
         InitializeComponent()
         ' Runs after InitializeComponent, because the combo must exist. Index 1 makes Name the
@@ -73,13 +75,14 @@ Public Class OperationsForm
         Dim ID As Integer
         If Not IsNothing(trvGroups.SelectedNode) Then
             oldGroupCode = trvGroups.SelectedNode.Tag.ToString
+            m_Operation.Operation.GroupID = m_Groups.GetID(oldGroupCode)
         Else
             m_Operation.Operation.GroupID = -1
             ' "000" is the group code used when no tree node is selected, and GroupID -1 means no
             ' group.
             oldGroupCode = "000"
         End If
-        Dim frmNew As New OperationsEditForm(m_Operation, sender, False)
+        Dim frmNew As New OperationsEditForm(m_Operation, m_Groups, False)
 
         frmNew.Text = Operations.Rm.GetString("strNewCaption")
         frmNew.cbMeasure1.Text = Operations.Rm.GetString("strMeaNumber")
@@ -129,7 +132,7 @@ Public Class OperationsForm
             If m_Operation.Operation.ID <> 1 Then
                 m_Operation.LoadOperation(dgView.CurrentRowIndex)
 
-                Dim frmEdit As New OperationsEditForm(m_Operation, sender, True)
+                Dim frmEdit As New OperationsEditForm(m_Operation, m_Groups, True)
 
                 frmEdit.tbCode.Text = m_Operation.Operation.Code
                 frmEdit.tbName.Text = m_Operation.Operation.Name
@@ -340,6 +343,7 @@ Public Class OperationsForm
 
             If Not IsNothing(ArryList) Then
                 GroupID = ArryList.Item(ArryList.Count - 1).ToString
+                ArryList.RemoveAt(ArryList.Count - 1)
             End If
             If m_Operation.GroupCode <> "" Then
                 m_Operation.GroupCode = ""
@@ -349,6 +353,8 @@ Public Class OperationsForm
             If Not IsNothing(ArryList) Then
                 ExpNodesCode = ArryList
             End If
+            m_Groups.FillTree(trvGroups, ExpNodesCode, GroupID)
+            If chbGroups.Checked AndAlso Not IsNothing(trvGroups.SelectedNode) Then trvGroups_AfterSelect(chbGroups, Nothing)
 
             ' Clear selected operations collections:
             m_Operation.SelectedOperations.Clear()
@@ -703,11 +709,14 @@ Public Class OperationsForm
         ' groups changed.
         If CType(frmSender, OperationsEditForm).RefreshGroups Then
             NewExpNodesCode = ExpNodesCode.Clone
+            m_Groups.FillTree(trvGroups, NewExpNodesCode, oldGroupCode)
+            ' When the old group is gone, the items of no group are listed.
+            If IsNothing(trvGroups.SelectedNode) Then trvGroups_AfterSelect(trvGroups, Nothing)
 
             If CType(frmSender, OperationsEditForm).FormResult = DialogResult.OK Then
                 ' If the edit form closed with OK but no group selected, the first root node is
-                ' selected here. This expects the tree to hold at least one node.
-                If IsNothing(CType(frmSender, OperationsEditForm).trvGroups.SelectedNode) Then
+                ' selected here, when the tree holds one.
+                If IsNothing(CType(frmSender, OperationsEditForm).trvGroups.SelectedNode) AndAlso trvGroups.Nodes.Count > 0 Then
                     trvGroups.SelectedNode = trvGroups.Nodes(0)
                 End If
             End If
@@ -731,6 +740,7 @@ Public Class OperationsForm
         If trvGroups.Visible OrElse TypeOf sender Is CheckBox Then
             Dim tempID As Integer = 0
             Dim GroupID As Integer
+            If Not IsNothing(trvGroups.SelectedNode) Then GroupID = m_Groups.GetID(trvGroups.SelectedNode.Tag.ToString)
             If dgView.VisibleRowCount > 0 Then tempID = m_Operation.GetID(dgView.CurrentRowIndex)
             If GroupID = 0 Then
                 GroupID = -1
@@ -764,13 +774,29 @@ Public Class OperationsForm
         ExpNodesCode.Remove(e.Node.Tag)
     End Sub
 
+    ''' <summary>
+    ''' Dragging a row of the grid carries the item's ID; dropping it on a group moves the item there.
+    ''' </summary>
+    Private Sub dgView_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles dgView.MouseMove
+        If e.Button = MouseButtons.Left AndAlso dgView.HitTest(e.X, e.Y).Type = DataGrid.HitTestType.Cell Then
+            dgView.DoDragDrop(m_Operation.GetID(dgView.CurrentRowIndex), DragDropEffects.Move)
+        End If
+    End Sub
+
     Private Sub trvGroups_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles trvGroups.DragEnter
+        If e.Data.GetDataPresent(GetType(Integer)) Then e.Effect = DragDropEffects.Move
     End Sub
 
     Private Sub trvGroups_DragOver(ByVal sender As Object, ByVal e As DragEventArgs) Handles trvGroups.DragOver
+        If e.Data.GetDataPresent(GetType(Integer)) Then e.Effect = DragDropEffects.Move
     End Sub
 
     Private Sub trvGroups_DragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles trvGroups.DragDrop
+        Dim ndGroup As TreeNode = trvGroups.GetNodeAt(trvGroups.PointToClient(New System.Drawing.Point(e.X, e.Y)))
+        If Not IsNothing(ndGroup) Then
+            m_Operation.ChangeOperationGroup(CInt(e.Data.GetData(GetType(Integer))), m_Groups.GetID(ndGroup.Tag.ToString))
+            ResizeGridColumns()
+        End If
     End Sub
 #End Region
 

@@ -45,3 +45,10 @@ CREATE TABLE Operations (
     -- An item is in use while another row names it here.
     OperationID INT NULL
 );
+
+-- A group's code is its parent's code followed by three digits.
+CREATE TABLE OperationGroups (
+    ID INT IDENTITY(1,1) PRIMARY KEY,
+    Code NVARCHAR(255) NOT NULL,
+    Name NVARCHAR(255) NOT NULL
+);

@@ -52,7 +52,12 @@ Friend Module TestDatabase
                       For Each frm As Form In Application.OpenForms
                           If TypeOf frm Is T AndAlso frm.Visible AndAlso (strTypeName Is Nothing OrElse frm.GetType().Name = strTypeName) Then
                               RemoveHandler Application.Idle, Handler
-                              Action(CType(frm, T))
+                              Try
+                                  Action(CType(frm, T))
+                              Catch ex As Exception
+                                  Console.WriteLine(ex)
+                                  frm.Close()
+                              End Try
                               Return
                           End If
                       Next
@@ -67,6 +72,14 @@ Friend Module TestDatabase
                                 If TypeOf ctl Is Button AndAlso ctl.Text.Replace("&", "") = strButton Then CType(ctl, Button).PerformClick()
                             Next
                         End Sub, "MessageBoxForm")
+    End Sub
+
+    ''' <summary>Answers the next input box with strText and OK.</summary>
+    Public Sub AnswerInputBox(ByVal strText As String)
+        Answer(Of Form)(Sub(frm As Form)
+                            frm.Controls.OfType(Of TextBox).First.Text = strText
+                            frm.Controls.OfType(Of Button).First(Function(btn) btn.Text = "OK").PerformClick()
+                        End Sub, "Form")
     End Sub
 
     ''' <summary>Types the text into the items dialog as its search as you type sees it.</summary>
