@@ -152,6 +152,8 @@ Public Class Operations
             Else
                 m_Dataview.RowFilter = ""
             End If
+            ' The grid rebuilds its rows for the filtered list, which can grow from empty.
+            If Not IsNothing(Cm) AndAlso m_OperationsForm.Visible Then Cm.Refresh()
         End Set
     End Property
 

@@ -63,6 +63,8 @@ Public Class OperationsForm
         PriceOut = 14
     End Enum
     Private Const WM_CHAR As Int32 = 258
+    ' The next row of the list to print.
+    Private m_PrintRow As Integer
 
 #End Region
 
@@ -241,6 +243,46 @@ Public Class OperationsForm
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPrint.Click
+        Dim pdList As New System.Drawing.Printing.PrintDocument
+        AddHandler pdList.PrintPage, AddressOf pdList_PrintPage
+        m_PrintRow = 0
+        pdList.Print()
+    End Sub
+
+    ''' <summary>
+    ''' Prints the rows of the grid's view from m_PrintRow on, as many as the page holds, with the
+    ''' grid's columns, their header texts, formats and relative widths.
+    ''' </summary>
+    Private Sub pdList_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        Dim dvList As DataView = CType(dgView.DataSource, DataView)
+        Dim Columns As GridColumnStylesCollection = dgView.TableStyles("Operations").GridColumnStyles
+        Dim fntHeader As New System.Drawing.Font(dgView.Font, System.Drawing.FontStyle.Bold)
+        Dim LineHeight As Single = fntHeader.GetHeight(e.Graphics) * 1.2F
+        Dim TotalWidth As Integer = 0
+        Dim x As Single
+        Dim y As Single = e.MarginBounds.Top
+
+        ' Mono draws the text of a printed page in points, not in hundredths of an inch.
+        If Not IsNothing(Type.GetType("Mono.Runtime")) Then e.Graphics.ScaleTransform(0.72F, 0.72F)
+        For Each col As DataGridColumnStyle In Columns
+            TotalWidth += col.Width
+        Next
+        For Row As Integer = -1 To dvList.Count - 1
+            If Row >= 0 AndAlso Row < m_PrintRow Then Continue For
+            If Row >= 0 AndAlso y + LineHeight > e.MarginBounds.Bottom Then Exit For
+            x = e.MarginBounds.Left
+            For Each col As DataGridTextBoxColumn In Columns
+                Dim sWidth As Single = CSng(e.MarginBounds.Width * col.Width / TotalWidth)
+                Dim strText As String = col.HeaderText
+                If Row >= 0 Then strText = String.Format("{0:" & col.Format & "}", dvList(Row)(col.MappingName))
+                e.Graphics.DrawString(strText, IIf(Row < 0, fntHeader, dgView.Font), System.Drawing.Brushes.Black, x, y)
+                x += sWidth
+            Next
+            y += LineHeight
+            If Row >= 0 Then m_PrintRow = Row + 1
+        Next
+        e.HasMorePages = m_PrintRow < dvList.Count
+        fntHeader.Dispose()
     End Sub
 
     Private Sub FillSortCombo(ByVal selIndex As Integer)
