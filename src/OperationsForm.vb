@@ -458,6 +458,22 @@ Public Class OperationsForm
     End Sub
 
     ''' <summary>
+    ''' Enter chooses and Esc cancels also while the grid has the focus, which takes both keys for
+    ''' itself.
+    ''' </summary>
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+        Select Case keyData
+            Case Keys.Enter
+                btnOK.PerformClick()
+                Return True
+            Case Keys.Escape
+                btnCancel.PerformClick()
+                Return True
+        End Select
+        Return MyBase.ProcessCmdKey(msg, keyData)
+    End Function
+
+    ''' <summary>
     ''' Each time the form becomes active, focus returns to the grid and its current row is
     ''' selected.
     ''' </summary>

@@ -86,7 +86,7 @@ Public Class SqlServerCommand
     ''' SELECT TOP n as LIMIT n, @@IDENTITY as last_insert_rowid() and an IDENTITY key as an
     ''' autoincrement key.
     ''' </summary>
-    Public Shared Function Translate(ByVal strSQL As String) As String
+    Private Shared Function Translate(ByVal strSQL As String) As String
         strSQL = Regex.Replace(strSQL, "\bISNULL\s*\(", "IFNULL(", RegexOptions.IgnoreCase)
         strSQL = Regex.Replace(strSQL, "\bSUM\s*\(", "TOTAL(", RegexOptions.IgnoreCase)
         strSQL = Regex.Replace(strSQL, "@@IDENTITY", "last_insert_rowid()", RegexOptions.IgnoreCase)

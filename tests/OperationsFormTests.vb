@@ -16,7 +16,7 @@ Public Class OperationsFormTests
 
         Answer(Of OperationsForm)(Sub(frm As OperationsForm)
                                       strFormat = CType(frm.dgView.TableStyles("Operations").GridColumnStyles("PriceIn"), DataGridTextBoxColumn).Format
-                                      frm.btnCancel.PerformClick()
+                                      PressKey(frm, Keys.Escape)
                                   End Sub)
         Assert.Equal(DialogResult.Cancel, Items.ShowForm())
         Assert.Equal("0.00", strFormat)
@@ -139,7 +139,7 @@ Public Class OperationsFormTests
                                       Items.Find(IDs(1))
                                       frm.dgView.Select(0)
                                       frm.dgView.Select(2)
-                                      frm.btnOK.PerformClick()
+                                      PressKey(frm, Keys.Enter)
                                   End Sub)
         Assert.Equal(DialogResult.OK, Items.ShowForm())
         Assert.Equal(IDs(1), Items.Operation.ID)

@@ -82,6 +82,12 @@ Friend Module TestDatabase
                         End Sub, "Form")
     End Sub
 
+    ''' <summary>Presses the key in the items dialog as the dialog's key handling sees it.</summary>
+    Public Sub PressKey(ByVal frm As OperationsForm, ByVal Key As Keys)
+        GetType(OperationsForm).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+            .Invoke(frm, New Object() {New Message, Key})
+    End Sub
+
     ''' <summary>Types the text into the items dialog as its search as you type sees it.</summary>
     Public Sub TypeKeys(ByVal frm As OperationsForm, ByVal strKeys As String)
         Dim KeyPress As Reflection.MethodInfo = GetType(OperationsForm).GetMethod("OperationsForm_KeyPress", _
