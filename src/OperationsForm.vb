@@ -267,19 +267,20 @@ Public Class OperationsForm
         For Each col As DataGridColumnStyle In Columns
             TotalWidth += col.Width
         Next
-        For Row As Integer = -1 To dvList.Count - 1
-            If Row >= 0 AndAlso Row < m_PrintRow Then Continue For
-            If Row >= 0 AndAlso y + LineHeight > e.MarginBounds.Bottom Then Exit For
+        ' The line before the page's first row is the header.
+        Dim FirstRow As Integer = m_PrintRow
+        For Row As Integer = FirstRow - 1 To dvList.Count - 1
+            If Row >= FirstRow AndAlso y + LineHeight > e.MarginBounds.Bottom Then Exit For
             x = e.MarginBounds.Left
             For Each col As DataGridTextBoxColumn In Columns
                 Dim sWidth As Single = CSng(e.MarginBounds.Width * col.Width / TotalWidth)
                 Dim strText As String = col.HeaderText
-                If Row >= 0 Then strText = String.Format("{0:" & col.Format & "}", dvList(Row)(col.MappingName))
-                e.Graphics.DrawString(strText, IIf(Row < 0, fntHeader, dgView.Font), System.Drawing.Brushes.Black, x, y)
+                If Row >= FirstRow Then strText = String.Format("{0:" & col.Format & "}", dvList(Row)(col.MappingName))
+                e.Graphics.DrawString(strText, IIf(Row < FirstRow, fntHeader, dgView.Font), System.Drawing.Brushes.Black, x, y)
                 x += sWidth
             Next
             y += LineHeight
-            If Row >= 0 Then m_PrintRow = Row + 1
+            If Row >= FirstRow Then m_PrintRow = Row + 1
         Next
         e.HasMorePages = m_PrintRow < dvList.Count
         fntHeader.Dispose()
