@@ -152,8 +152,6 @@ Public Class Operations
             Else
                 m_Dataview.RowFilter = ""
             End If
-            ' The grid rebuilds its rows for the filtered list, which can grow from empty.
-            If Not IsNothing(Cm) AndAlso m_OperationsForm.Visible Then Cm.Refresh()
         End Set
     End Property
 
@@ -169,6 +167,12 @@ Public Class Operations
 
     Private Sub OnListChanged(ByVal sender As Object, ByVal args As ListChangedEventArgs) _
     Handles m_Dataview.ListChanged
+        ' A list that fills again after it was empty is bound anew, before the grid moves to its
+        ' first row: Mono's grid would move there while it still has no rows, and take no clicks.
+        If Not IsNothing(Cm) AndAlso Cm.Position = -1 AndAlso m_Dataview.Count > 0 Then
+            m_OperationsForm.dgView.DataSource = Nothing
+            m_OperationsForm.dgView.DataSource = m_Dataview
+        End If
         Select Case strSortColumn
             Case "Code"
                 m_Dataview.Sort = "IsVeryUsed, Code, Name, Measure1, PriceIn, PriceOut, Quantity, ID"
@@ -350,6 +354,11 @@ Public Class Operations
                 End Select
             End If
             If Filter <> "" Then m_Dataview.RowFilter = Filter
+            ' Mono's grid moves its current row only once it has a window, so it gets one before the
+            ' dialog is first shown; and it lets go of its selected rows before it takes the new
+            ' list, which can be shorter.
+            Dim hGrid As IntPtr = m_OperationsForm.dgView.Handle
+            If Not IsNothing(Cm) Then Cm.Refresh()
             m_OperationsForm.dgView.DataSource = m_Dataview
             Cm = CType(m_OperationsForm.dgView.BindingContext(m_Dataview), CurrencyManager)
             If RowIndex <> 0 Then

@@ -168,4 +168,50 @@ Public Class OperationsFormTests
         Assert.Equal(Count, Listed)
     End Sub
 
+    ''' <summary>Food holds Cheese and Milk, Drinks nothing; Apples and Walnuts are in no group.</summary>
+    Private Function ItemsInFood(ByRef Items As Operations) As Integer()
+        Items = NewOperations()
+        Dim Groups As New OperationGroups(Items)
+        Groups.Add(Nothing, "Drinks")
+        Dim Food As Integer = Groups.GetID(Groups.Add(Nothing, "Food"))
+        Return New Integer() {AddItem(Items, "100", "Cheese", , , Food), AddItem(Items, "200", "Milk", , , Food), _
+                              AddItem(Items, "300", "Apples"), AddItem(Items, "400", "Walnuts")}
+    End Function
+
+    <Fact>
+    Public Sub ARowThatComesBackAfterAnEmptyListTakesAClick()
+        Dim Items As Operations = Nothing
+        Dim IDs() As Integer = ItemsInFood(Items)
+
+        Answer(Of OperationsForm)(Sub(frm As OperationsForm)
+                                      frm.trvGroups.SelectedNode = frm.trvGroups.Nodes(0)
+                                      frm.trvGroups.SelectedNode = frm.trvGroups.Nodes(1)
+                                      PressRow(frm, 1)
+                                      frm.btnOK.PerformClick()
+                                  End Sub)
+        Assert.Equal(DialogResult.OK, Items.ShowForm())
+        Assert.Equal(IDs(1), Items.Operation.ID)
+    End Sub
+
+    <Fact>
+    Public Sub AGroupIsListedAfterTheSelectedRowWasDeleted()
+        Dim Items As Operations = Nothing
+        Dim IDs() As Integer = ItemsInFood(Items)
+        Dim Listed As Integer
+
+        Answer(Of OperationsForm)(Sub(frm As OperationsForm)
+                                      Items.Find(IDs(3))
+                                      frm.dgView.Select(frm.dgView.CurrentRowIndex)
+                                      AnswerMessageBox("Yes")
+                                      frm.btnDelete.PerformClick()
+                                      frm.trvGroups.SelectedNode = frm.trvGroups.Nodes(1)
+                                      Listed = Items.Cm.Count
+                                      PressRow(frm, 1)
+                                      frm.btnOK.PerformClick()
+                                  End Sub)
+        Assert.Equal(DialogResult.OK, Items.ShowForm())
+        Assert.Equal(2, Listed)
+        Assert.Equal(IDs(1), Items.Operation.ID)
+    End Sub
+
 End Class

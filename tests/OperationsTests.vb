@@ -110,4 +110,28 @@ Public Class OperationsTests
         Assert.False(Items.FindByBarcode(" "))
     End Sub
 
+    <Fact>
+    Public Sub CompleteWithoutTheDialogFillsTheName()
+        Dim Items As Operations = NewOperations()
+        AddItem(Items, "100", "Apple juice")
+        AddItem(Items, "200", "Cheddar")
+        Dim tbSearch As New TextBox
+        tbSearch.Text = "ch"
+
+        Items.Complete(tbSearch)
+        Assert.Equal("Cheddar", tbSearch.Text)
+        Assert.Equal("eddar", tbSearch.SelectedText)
+    End Sub
+
+    <Fact>
+    Public Sub FindByIDWithoutTheDialogMakesItTheOperation()
+        Dim Items As Operations = NewOperations()
+        AddItem(Items, "100", "Apple juice")
+        Dim ID As Integer = AddItem(Items, "200", "Bread")
+        AddItem(Items, "300", "Cheddar")
+
+        Assert.Equal(Operations.SearchResultsType.ExactMatch, Items.Find(ID).Result)
+        Assert.Equal("Bread", Items.Operation.Name)
+    End Sub
+
 End Class

@@ -88,6 +88,13 @@ Friend Module TestDatabase
             .Invoke(frm, New Object() {New Message, Key})
     End Sub
 
+    ''' <summary>Presses the left button on a row of the items grid, through the grid's own mouse handling.</summary>
+    Public Sub PressRow(ByVal frm As OperationsForm, ByVal Row As Integer)
+        Dim rcCell As System.Drawing.Rectangle = frm.dgView.GetCellBounds(Row, 1)
+        GetType(DataGrid).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+            .Invoke(frm.dgView, New Object() {New MouseEventArgs(MouseButtons.Left, 1, rcCell.X + 2, rcCell.Y + 2, 0)})
+    End Sub
+
     ''' <summary>Types the text into the items dialog as its search as you type sees it.</summary>
     Public Sub TypeKeys(ByVal frm As OperationsForm, ByVal strKeys As String)
         Dim KeyPress As Reflection.MethodInfo = GetType(OperationsForm).GetMethod("OperationsForm_KeyPress", _
