@@ -523,30 +523,30 @@ Public Class OperationsForm
             ' The ID is taken before re-sorting and found again afterwards, so the selection
             ' follows the same item rather than the same row index.
             Dim currentID As Integer = m_Operation.GetID(dgView.CurrentRowIndex)
-            Select Case cbSort.SelectedIndex
-                Case 0
+            Select Case cbSort.SelectedItem
+                Case Operations.Rm.GetString("strCode")
                     m_Operation.strSortColumn = "Code"
                     ' IsVeryUsed leads every sort so frequently used items stay grouped, and ID
                     ' ends every sort so rows that tie on all other keys keep a fixed order.
                     CType(dgView.DataSource, DataView).Sort = "IsVeryUsed, Code, Name, Measure1, PriceIn, " & _
                     "PriceOut, Quantity, ID"
-                Case 1
+                Case Operations.Rm.GetString("strName")
                     m_Operation.strSortColumn = "Name"
                     CType(dgView.DataSource, DataView).Sort = "IsVeryUsed, Name, Code, Measure1, PriceIn, " & _
                     "PriceOut, Quantity, ID"
-                Case 2
+                Case Operations.Rm.GetString("strMea")
                     m_Operation.strSortColumn = "Measure1"
                     CType(dgView.DataSource, DataView).Sort = "IsVeryUsed, Measure1, Name, Code,  PriceIn, " & _
                     "PriceOut, Quantity, ID"
-                Case 3
+                Case Operations.Rm.GetString("strPriceIn")
                     m_Operation.strSortColumn = "PriceIn"
                     CType(dgView.DataSource, DataView).Sort = "IsVeryUsed,  PriceIn, Name, Code,  Measure1, " & _
                     "PriceOut, Quantity, ID"
-                Case 4
+                Case Operations.Rm.GetString("strPriceOut")
                     m_Operation.strSortColumn = "PriceOut"
                     CType(dgView.DataSource, DataView).Sort = "IsVeryUsed,  PriceOut, Name, Code,  Measure1, " & _
                     "PriceIn, Quantity, ID"
-                Case 5
+                Case Operations.Rm.GetString("strQtty")
                     m_Operation.strSortColumn = "Quantity"
                     CType(dgView.DataSource, DataView).Sort = "IsVeryUsed, Quantity, Name, Code,  Measure1, " & _
                     "PriceIn, PriceOut, ID"
@@ -584,7 +584,7 @@ Public Class OperationsForm
             ResizeGridColumns()
 
             SetSelectedOperations()
-        ElseIf Not IsNothing(trvGroups.SelectedNode) Then
+        ElseIf Me.Created Then      ' not while InitializeComponent checks the box
             dgView.Visible = False
             dgView.Width -= trvGroups.Width
             dgView.Left = trvGroups.Width + trvGroups.Left
@@ -592,8 +592,8 @@ Public Class OperationsForm
             Dim tmpTreeViewArgs As TreeViewEventArgs
             ' The sender is the CheckBox and the args are Nothing. The tree is still hidden at
             ' this point, so the CheckBox test in AfterSelect is what lets the group filter be
-            ' applied.
-            trvGroups_AfterSelect(chbGroups, tmpTreeViewArgs)
+            ' applied. With no group selected, all items stay listed.
+            If Not IsNothing(trvGroups.SelectedNode) Then trvGroups_AfterSelect(chbGroups, tmpTreeViewArgs)
             trvGroups.Visible = chbGroups.Checked
             dgView.Visible = True
             ResizeGridColumns()
@@ -644,7 +644,7 @@ Public Class OperationsForm
         coefficient = dgView.Width - dgView.TableStyles("Operations").RowHeaderWidth
         If Not IsNothing(dgView.DataSource) Then
             If CType(dgView.DataSource, DataView).Count > dgView.VisibleRowCount Then _
-            coefficient -= dgView.Width
+            coefficient -= SystemInformation.VerticalScrollBarWidth
         End If
         coefficient -= 4
         Dim strLastColumnName As String = _

@@ -77,10 +77,12 @@ Public Class OperationGroupsTests
         Dim Groups As OperationGroups = Nothing
         Dim IDs() As Integer = ItemsInGroups(Items, Groups)
         Dim strShown As String = ""
+        Dim bTreeBeside As Boolean
 
         Answer(Of OperationsForm)(Sub(frm As OperationsForm)
                                       frm.chbGroups.Checked = False
                                       frm.chbGroups.Checked = True
+                                      bTreeBeside = frm.trvGroups.Visible AndAlso frm.dgView.Left = frm.trvGroups.Right
                                       Items.Find(IDs(1))
                                       Answer(Of OperationsEditForm)(Sub(frmEdit As OperationsEditForm)
                                                                         strShown = frmEdit.trvGroups.SelectedNode.Text
@@ -93,6 +95,7 @@ Public Class OperationGroupsTests
         Items.ShowForm()
         Items.Load()
         LoadItem(Items, IDs(1))
+        Assert.True(bTreeBeside)
         Assert.Equal("Food", strShown)
         Assert.Equal(Groups.GetID("001"), Items.Operation.GroupID)
     End Sub

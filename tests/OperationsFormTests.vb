@@ -10,17 +10,26 @@ Public Class OperationsFormTests
     Public Sub OpeningClearsTheSelectionAndFormatsTheColumns()
         Dim Items As Operations = Nothing
         ItemsWithThree(Items)
+        ' More items than the grid shows, so that it has a scroll bar.
+        For i As Integer = 1 To 30
+            AddItem(Items, CStr(400 + i), "Item " & i)
+        Next
         Items.SelectedOperations.Add(Items.Operation)
         Items.pPriceFormat = "0.00"
         Dim strFormat As String = ""
+        Dim Widths As New List(Of Integer)
 
         Answer(Of OperationsForm)(Sub(frm As OperationsForm)
                                       strFormat = CType(frm.dgView.TableStyles("Operations").GridColumnStyles("PriceIn"), DataGridTextBoxColumn).Format
+                                      For Each col As DataGridColumnStyle In frm.dgView.TableStyles("Operations").GridColumnStyles
+                                          Widths.Add(col.Width)
+                                      Next
                                       PressKey(frm, Keys.Escape)
                                   End Sub)
         Assert.Equal(DialogResult.Cancel, Items.ShowForm())
         Assert.Equal("0.00", strFormat)
         Assert.Empty(Items.SelectedOperations)
+        Assert.All(Widths, Sub(Width As Integer) Assert.True(Width > 0))
     End Sub
 
     <Fact>
