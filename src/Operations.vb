@@ -829,7 +829,6 @@ Public Class Operations
     End Function
 
     Public Function FindByBarcode(ByVal Search As String) As Boolean
-        Dim Result As Integer
         Dim strSQL As String
 
         If Trim(Search) = "" Then
@@ -919,7 +918,6 @@ Public Class Operations
     End Function
 
     Public Function PriceOut(ByVal PartnerPriceGroup As Integer) As Double
-        Dim Price As Double = 0
         Dim pPrice As Double
 
         Select Case PartnerPriceGroup
@@ -944,14 +942,13 @@ Public Class Operations
             Case 9
                 pPrice = Operation.PriceOut10
             Case Else
-                pPrice = Price
+                pPrice = 0
         End Select
 
         Return pPrice
     End Function
 
     Public Function PriceOut(ByVal Operation As TOperation, ByVal PartnerPriceGroup As Integer) As Double
-        Dim Price As Double = 0
         Dim pPrice As Double
 
         Select Case PartnerPriceGroup
@@ -976,7 +973,7 @@ Public Class Operations
             Case 9
                 pPrice = Operation.PriceOut10
             Case Else
-                pPrice = Price
+                pPrice = 0
         End Select
 
         Return pPrice

@@ -366,13 +366,7 @@ Public Class OperationsEditForm
 
     Private Sub btnNewGroup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewGroup.Click
 
-
-        Dim rootNodesCode As ArrayList
-
         Dim NewNodeRTF As String
-
-        rootNodesCode = New ArrayList
-        rootNodesCode = CType(Me.ExpNodesCode.Clone, ArrayList)
 
         If Not IsNothing(Me.trvGroups.SelectedNode) Then
             NewNodeRTF = Me.trvGroups.SelectedNode.Tag.ToString
@@ -390,13 +384,7 @@ Public Class OperationsEditForm
 
     Private Sub btnEditGroup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditGroup.Click
 
-        Dim rootNodesCode As ArrayList
-
-        rootNodesCode = New ArrayList
-        rootNodesCode = CType(Me.ExpNodesCode.Clone, ArrayList)
-
         If Not IsNothing(Me.trvGroups.SelectedNode) Then
-            Me.trvGroups.SelectedNode.Tag.ToString()
             Dim strName As String = InputBox(Me.btnEditGroup.Text, , Me.trvGroups.SelectedNode.Text)
             If strName.Trim <> "" Then
                 m_Groups.Rename(Me.trvGroups.SelectedNode.Tag.ToString, strName)
@@ -411,11 +399,7 @@ Public Class OperationsEditForm
 
     Private Sub btnDeleteGroup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteGroup.Click
 
-        Dim rootNodesCode As New ArrayList
-
-        Dim selNode As New TreeNode
-
-        selNode = Me.trvGroups.SelectedNode
+        Dim selNode As TreeNode = Me.trvGroups.SelectedNode
 
         If Not IsNothing(selNode) Then
             Dim nodeCount As Integer = selNode.GetNodeCount(True)

@@ -71,7 +71,6 @@ Public Class OperationsForm
 #Region "Methods"
 
     Private Sub btnNew_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnNew.Click
-        Dim tSelectedIndex As Integer = m_Operation.Cm.Position
         Dim i As Integer
         Dim oldGroupCode As String
         Dim ID As Integer
@@ -289,9 +288,6 @@ Public Class OperationsForm
     Private Sub FillSortCombo(ByVal selIndex As Integer)
         Try
 
-            Dim dgTableStyle As DataGridTableStyle = New DataGridTableStyle
-
-            dgTableStyle = dgView.TableStyles("Operations")
             cbSort.Items.Clear()
             cbSort.Items.Add(Operations.Rm.GetString("strCode"))
             cbSort.Items.Add(Operations.Rm.GetString("strName"))
@@ -366,7 +362,7 @@ Public Class OperationsForm
     End Sub
 
     Private Sub OperationsForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Dim ArryList As New ArrayList
+        Dim ArryList As ArrayList
         Dim HelpProvOperations As New HelpProvider
         HelpProvOperations.HelpNamespace = Application.StartupPath + "\help.chm"
         HelpProvOperations.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
@@ -589,11 +585,10 @@ Public Class OperationsForm
             dgView.Width -= trvGroups.Width
             dgView.Left = trvGroups.Width + trvGroups.Left
             m_Operation.LoadOperation(dgView.CurrentRowIndex)
-            Dim tmpTreeViewArgs As TreeViewEventArgs
             ' The sender is the CheckBox and the args are Nothing. The tree is still hidden at
             ' this point, so the CheckBox test in AfterSelect is what lets the group filter be
             ' applied. With no group selected, all items stay listed.
-            If Not IsNothing(trvGroups.SelectedNode) Then trvGroups_AfterSelect(chbGroups, tmpTreeViewArgs)
+            If Not IsNothing(trvGroups.SelectedNode) Then trvGroups_AfterSelect(chbGroups, Nothing)
             trvGroups.Visible = chbGroups.Checked
             dgView.Visible = True
             ResizeGridColumns()
@@ -708,7 +703,6 @@ Public Class OperationsForm
             ' remove from collection:
             m_Operation.SelectedOperations.Clear()
         Else
-            Dim dv As New DataView
             Dim i As Integer
 
             For i = 0 To CType(dgView.DataSource, DataView).Count - 1
