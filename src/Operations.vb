@@ -582,7 +582,7 @@ Public Class Operations
             End If
         Else
             Dim r As SearchResult = FindInternal("Code")
-            If CType(r.Result, SearchResultsType) = SearchResultsType.ExactMatch Then
+            If r.Result = SearchResultsType.ExactMatch Then
                 Return (r)
             Else
                 strSortColumn = "Name"

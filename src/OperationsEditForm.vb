@@ -1,7 +1,7 @@
 Public Class OperationsEditForm
 
     Private m_Operation As Operations
-    Private m_Groups As Object
+    Private m_Groups As OperationGroups
     Private m_Action As ActionType
 
     ''' <summary>
@@ -37,7 +37,7 @@ Public Class OperationsEditForm
     ''' The combos are filled after InitializeComponent because the controls do not exist before it.
     ''' Add mode zeroes the prices on OK.
     ''' </summary>
-    Public Sub New(ByRef Operation As Operations, ByRef cGroups As Object, ByVal edit As Boolean)
+    Public Sub New(ByRef Operation As Operations, ByRef cGroups As OperationGroups, ByVal edit As Boolean)
         MyBase.New()
 
         m_Operation = Operation
@@ -158,7 +158,7 @@ Public Class OperationsEditForm
         End If
 
         ' This runs in Edit mode too, so every OK stores PriceIn as 0, not only for new items.
-        m_Operation.Operation.PriceIn = CDbl(0)
+        m_Operation.Operation.PriceIn = 0
 
         m_Operation.Validate()
 

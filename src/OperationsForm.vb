@@ -156,7 +156,7 @@ Public Class OperationsForm
                     ' cbType.SelectedIndex is taken straight from the enum value, so the combo
                     ' items must follow OperationTypes order. Types outside ProductionUsed to
                     ' DirectSell fall back to ProductionUsed.
-                    frmEdit.cbType.SelectedIndex = CShort(m_Operation.Operation.Type)
+                    frmEdit.cbType.SelectedIndex = m_Operation.Operation.Type
                 Else
                     frmEdit.cbType.SelectedIndex = OperationTypes.ProductionUsed
                 End If
@@ -212,7 +212,7 @@ Public Class OperationsForm
                     New String() {m_Operation.Operation.Name}), Me.Text)
                 Else
                     If MessageBox.Show(m_Operation.GetResStringWithParams(Operations.Rm.GetString("strDelPrompt"), _
-                    New String() {dgView.Item(CInt(dgView.CurrentRowIndex), 1).ToString()}), Me.Text, _
+                    New String() {dgView.Item(dgView.CurrentRowIndex, 1).ToString()}), Me.Text, _
                     MessageBoxButtons.YesNo) <> DialogResult.Yes Then Exit Try
 
                     Dim i As Integer = dgView.VisibleRowCount
@@ -321,20 +321,20 @@ Public Class OperationsForm
                     ' actually changes, so the combo and the grid sort stay in step.
                     cbSort.SelectedIndex = 0
                     m_Operation.strSortColumn = "Code"
-                    m_Operation.SortGridByString(("IsVeryUsed, Code, Name, Measure1, PriceIn, " & _
-                    "PriceOut, Quantity, ID"))
+                    m_Operation.SortGridByString("IsVeryUsed, Code, Name, Measure1, PriceIn, " & _
+                    "PriceOut, Quantity, ID")
 
                 Case "Name"
                     cbSort.SelectedIndex = 1
                     m_Operation.strSortColumn = "Name"
-                    m_Operation.SortGridByString(("IsVeryUsed, Name, Code, Measure1, PriceIn, " & _
-                    "PriceOut, Quantity, ID"))
+                    m_Operation.SortGridByString("IsVeryUsed, Name, Code, Measure1, PriceIn, " & _
+                    "PriceOut, Quantity, ID")
 
                 Case "Measure1"
                     cbSort.SelectedIndex = 2
                     m_Operation.strSortColumn = "Measure1"
-                    m_Operation.SortGridByString(("IsVeryUsed,  Measure1,  Code, Name, PriceIn, " & _
-                    "PriceOut, Quantity, ID"))
+                    m_Operation.SortGridByString("IsVeryUsed,  Measure1,  Code, Name, PriceIn, " & _
+                    "PriceOut, Quantity, ID")
 
 
                 Case "PriceIn"
@@ -343,20 +343,20 @@ Public Class OperationsForm
                     ' indices.
                     cbSort.SelectedIndex = cbSort.Items.IndexOf(Operations.Rm.GetString("strPriceIn"))
                     m_Operation.strSortColumn = "PriceIn"
-                    m_Operation.SortGridByString(("IsVeryUsed, PriceIn, Name, Code, Measure1, " & _
-                    "PriceOut, Quantity, ID"))
+                    m_Operation.SortGridByString("IsVeryUsed, PriceIn, Name, Code, Measure1, " & _
+                    "PriceOut, Quantity, ID")
 
                 Case "PriceOut"
                     cbSort.SelectedIndex = cbSort.Items.IndexOf(Operations.Rm.GetString("strPriceOut"))
                     m_Operation.strSortColumn = "PriceOut"
-                    m_Operation.SortGridByString(("IsVeryUsed, PriceOut, Name, Code, Measure1, " & _
-                    "PriceIn, Quantity, ID"))
+                    m_Operation.SortGridByString("IsVeryUsed, PriceOut, Name, Code, Measure1, " & _
+                    "PriceIn, Quantity, ID")
 
                 Case "Quantity"
                     cbSort.SelectedIndex = cbSort.Items.IndexOf(Operations.Rm.GetString("strQtty"))
                     m_Operation.strSortColumn = "Quantity"
-                    m_Operation.SortGridByString(("IsVeryUsed, Quantity, Name, Code,  Measure1, " & _
-                    "PriceIn, PriceOut, ID"))
+                    m_Operation.SortGridByString("IsVeryUsed, Quantity, Name, Code,  Measure1, " & _
+                    "PriceIn, PriceOut, ID")
             End Select
         End If
     End Sub
@@ -427,7 +427,7 @@ Public Class OperationsForm
         Else
             ExpNodesCode.Add("000")
         End If
-        trvGroups.Tag = (ExpNodesCode)
+        trvGroups.Tag = ExpNodesCode
         lbSearch.Text = ""
     End Sub
 
@@ -500,7 +500,7 @@ Public Class OperationsForm
             ' Leading spaces are removed, so a space typed as the first character never reaches
             ' Find.
             s = s.TrimStart
-            m_Operation.Find((s), chbFilter.Checked)
+            m_Operation.Find(s, chbFilter.Checked)
             ' Column widths depend on the visible row count, so they are recomputed only when a
             ' search changes it.
             If tVisibleRowCount <> dgView.VisibleRowCount Then
@@ -555,7 +555,7 @@ Public Class OperationsForm
 
     Private Sub chbFilter_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chbFilter.CheckedChanged
         ' The search is re-run with the new mode only when search text is present.
-        If lbSearch.Text <> "" Then m_Operation.Find((lbSearch.Text), chbFilter.Checked)
+        If lbSearch.Text <> "" Then m_Operation.Find(lbSearch.Text, chbFilter.Checked)
         dgView.Focus()
         If dgView.VisibleRowCount > 0 Then dgView.Select(dgView.CurrentRowIndex)
     End Sub
@@ -754,22 +754,22 @@ Public Class OperationsForm
         End Try
     End Sub
 
-    Private Sub RefreshGroupsList(ByVal frmSender As Windows.Forms.Form, _
+    Private Sub RefreshGroupsList(ByVal frmSender As OperationsEditForm, _
     ByVal oldGroupCode As String, _
     ByVal oldOperationID As Integer)
         Dim NewExpNodesCode As New ArrayList()
         ' The list of expanded node codes is replaced only when the edit form reports that the
         ' groups changed.
-        If CType(frmSender, OperationsEditForm).RefreshGroups Then
+        If frmSender.RefreshGroups Then
             NewExpNodesCode = ExpNodesCode.Clone
             m_Groups.FillTree(trvGroups, NewExpNodesCode, oldGroupCode)
             ' When the old group is gone, the items of no group are listed.
             If IsNothing(trvGroups.SelectedNode) Then trvGroups_AfterSelect(trvGroups, Nothing)
 
-            If CType(frmSender, OperationsEditForm).FormResult = DialogResult.OK Then
+            If frmSender.FormResult = DialogResult.OK Then
                 ' If the edit form closed with OK but no group selected, the first root node is
                 ' selected here, when the tree holds one.
-                If IsNothing(CType(frmSender, OperationsEditForm).trvGroups.SelectedNode) AndAlso trvGroups.Nodes.Count > 0 Then
+                If IsNothing(frmSender.trvGroups.SelectedNode) AndAlso trvGroups.Nodes.Count > 0 Then
                     trvGroups.SelectedNode = trvGroups.Nodes(0)
                 End If
             End If
@@ -799,7 +799,7 @@ Public Class OperationsForm
                 GroupID = -1
             End If
 
-            m_Operation.Filter = "GroupID=" & CStr(GroupID)
+            m_Operation.Filter = "GroupID=" & GroupID
             ' An active search is re-applied to the new group. Without one, the previously current
             ' item is found again.
             If lbSearch.Text <> "" Then
