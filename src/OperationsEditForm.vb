@@ -296,15 +296,15 @@ Public Class OperationsEditForm
 
     Private Sub OperationsEditForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' This local hides the field. It receives the expanded-node list the caller left in
-        ' trvGroups.Tag. If that cast throws, the catch skips the remaining steps.
-        Dim ExpNodesCode As New ArrayList
+        ' SavedNodesCode receives the expanded-node list the caller left in trvGroups.Tag. If that
+        ' cast throws, the catch skips the remaining steps.
+        Dim SavedNodesCode As ArrayList
 
         Try
 
             Me.FormResult = System.Windows.Forms.DialogResult.Cancel
 
-            ExpNodesCode = CType(Me.trvGroups.Tag, ArrayList)
+            SavedNodesCode = CType(Me.trvGroups.Tag, ArrayList)
 
             If m_Operation.Operation.GroupID = 0 Then
                 m_Operation.Operation.GroupID = -1
@@ -312,8 +312,8 @@ Public Class OperationsEditForm
 
             Me.ExpNodesCode.Clear()
 
-            If Not IsNothing(ExpNodesCode) Then
-                Me.ExpNodesCode = ExpNodesCode
+            If Not IsNothing(SavedNodesCode) Then
+                Me.ExpNodesCode = SavedNodesCode
             End If
             m_Groups.FillTree(Me.trvGroups, Me.ExpNodesCode, m_Groups.GetCode(m_Operation.Operation.GroupID))
 
@@ -366,15 +366,15 @@ Public Class OperationsEditForm
 
     Private Sub btnNewGroup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewGroup.Click
 
-        Dim NewNodeRTF As String
+        Dim strParentCode As String
 
         If Not IsNothing(Me.trvGroups.SelectedNode) Then
-            NewNodeRTF = Me.trvGroups.SelectedNode.Tag.ToString
+            strParentCode = Me.trvGroups.SelectedNode.Tag.ToString
         End If
 
         Dim strName As String = InputBox(Me.btnNewGroup.Text)
         If strName.Trim <> "" Then
-            m_Groups.FillTree(Me.trvGroups, Me.ExpNodesCode, m_Groups.Add(NewNodeRTF, strName))
+            m_Groups.FillTree(Me.trvGroups, Me.ExpNodesCode, m_Groups.Add(strParentCode, strName))
             Me.m_RefreshGroups = Me.m_RefreshGroups Or GroupsAction.Reload
         End If
 

@@ -305,7 +305,7 @@ Public Class OperationsForm
     ''' <summary>
     ''' A click on a column header sorts by that column and moves the sort combo to match.
     ''' </summary>
-    Private Sub dgOperations_MouseDown( _
+    Private Sub dgView_MouseDown( _
     ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
     Handles dgView.MouseDown
         ' Find clicked object.
@@ -362,7 +362,7 @@ Public Class OperationsForm
     End Sub
 
     Private Sub OperationsForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Dim ArryList As ArrayList
+        Dim SavedNodesCode As ArrayList
         Dim HelpProvOperations As New HelpProvider
         HelpProvOperations.HelpNamespace = Application.StartupPath + "\help.chm"
         HelpProvOperations.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
@@ -377,22 +377,22 @@ Public Class OperationsForm
             ' trvGroups.Tag carries the codes of the nodes expanded during the last opening. The
             ' Closing handler appends the selected group code, so that code is always the last
             ' element.
-            ArryList = trvGroups.Tag
-            Dim GroupID As String
+            SavedNodesCode = trvGroups.Tag
+            Dim strSelectedCode As String
 
-            If Not IsNothing(ArryList) Then
-                GroupID = ArryList.Item(ArryList.Count - 1).ToString
-                ArryList.RemoveAt(ArryList.Count - 1)
+            If Not IsNothing(SavedNodesCode) Then
+                strSelectedCode = SavedNodesCode.Item(SavedNodesCode.Count - 1).ToString
+                SavedNodesCode.RemoveAt(SavedNodesCode.Count - 1)
             End If
             If m_Operation.GroupCode <> "" Then
                 m_Operation.GroupCode = ""
                 m_Operation.Find(m_Operation.OperationID)
             End If
             ExpNodesCode.Clear()
-            If Not IsNothing(ArryList) Then
-                ExpNodesCode = ArryList
+            If Not IsNothing(SavedNodesCode) Then
+                ExpNodesCode = SavedNodesCode
             End If
-            m_Groups.FillTree(trvGroups, ExpNodesCode, GroupID)
+            m_Groups.FillTree(trvGroups, ExpNodesCode, strSelectedCode)
             If chbGroups.Checked AndAlso Not IsNothing(trvGroups.SelectedNode) Then trvGroups_AfterSelect(chbGroups, Nothing)
 
             ' Clear selected operations collections:
@@ -605,7 +605,7 @@ Public Class OperationsForm
         If dgView.VisibleRowCount > 0 Then dgView.Select(dgView.CurrentRowIndex)
     End Sub
 
-    Private Sub dgOperations_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles dgView.GotFocus
+    Private Sub dgView_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles dgView.GotFocus
         If dgView.VisibleRowCount > 0 Then dgView.Select(dgView.CurrentRowIndex)
     End Sub
 
